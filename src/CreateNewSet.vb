@@ -151,24 +151,3 @@ Public Class CreateNewSet
     End Function
 
 End Class
-
-
-''' <summary>
-''' Adds no members of its own. Each constructor passes its arguments straight to Exception.
-''' </summary>
-Public Class BSFCException
-    Inherits Exception
-
-    Public Sub New()
-        MyBase.New()
-    End Sub
-
-    Public Sub New(ByVal message As String)
-        MyBase.New(message)
-    End Sub
-
-    Public Sub New(ByVal message As String, ByVal inner As Exception)
-        MyBase.New(message, inner)
-    End Sub
-
-End Class

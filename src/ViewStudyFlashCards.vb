@@ -134,8 +134,8 @@ Public Class ViewStudyFlashCards
             If ((CardNumber >= 1) And (CardNumber <= (Data.NumberCards("OpenSet")))) Then
                 Data.SetValue(AppSettings.SetsPath & "\" & _
                                   AppSettings.OpenSet & ".bsfc", _
-                                  "Card" & CStr(CardNumber) & _
-                                  ":InUse", _
+                                  "Card" & CStr(CardNumber), _
+                                  "InUse", _
                                   False)
                 StudyFlashCardsDataGridView.DataSource = StudyFlashCardstoArray()
             Else
@@ -224,8 +224,8 @@ Public Class ViewStudyFlashCards
             For i = 1 To Data.NumberCards("OpenSet")
                 Data.SetValue(AppSettings.SetsPath & "\" & _
                                   AppSettings.OpenSet & ".bsfc", _
-                                  "Card" & CStr(i) & _
-                                  ":InUse", _
+                                  "Card" & CStr(i), _
+                                  "InUse", _
                                   CStr(False))
             Next
         End If
