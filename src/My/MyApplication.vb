@@ -15,6 +15,7 @@ Namespace My
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
             ''''Splash Screen Code
             MinimumSplashScreenDisplayTime = 3000
+            If Not INIData.GetSetting(Application.Info.DirectoryPath & "\AppSettings.ini", "ShowSplashScreen", INT_32.Minus_One, User.Name) Then SplashScreen.Close()
             ' This runs before AppSettings.ini is created below, so on a first run only the
             ' default passed here decides.
             If INIData.GetSetting(Application.Info.DirectoryPath & "\AppSettings.ini", "CheckUpdatesStartup", INT_32.Minus_One, User.Name) Then AppSettings.CheckUpdates(True)
