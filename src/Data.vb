@@ -112,7 +112,8 @@ Public Class Data
                         ' Deleting first means the rebuilt set starts from no file at all. All
                         ' existing cards are lost, as the prompt warns.
                         IO.File.Delete(FilePath)
-                        CreateNewSet.CreateINISet(FilePath, cards)
+                        ' CreateINISet adds ".bsfci" itself, so it is handed the path without one.
+                        CreateNewSet.CreateINISet(IO.Path.ChangeExtension(FilePath, Nothing), cards)
                         CheckFile = True
                     Else
                         CheckFile = False

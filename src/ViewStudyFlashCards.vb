@@ -71,6 +71,22 @@ Public Class ViewStudyFlashCards
 
     End Sub
 
+    ''' <summary>
+    ''' Every new DataSource ends here: the bound columns are made editable again, but the
+    ''' read-only card number, and the columns and rows are sized to the cards' texts.
+    ''' </summary>
+    ''' <param name="sender">The Sender</param>
+    ''' <param name="e">The EventArgs</param>
+    Private Sub StudyFlashCardsDataGridView_DataBindingComplete(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewBindingCompleteEventArgs) Handles StudyFlashCardsDataGridView.DataBindingComplete
+
+        For Each column As DataGridViewColumn In StudyFlashCardsDataGridView.Columns
+            column.ReadOnly = (column.DataPropertyName = "CardNumb")
+        Next
+        StudyFlashCardsDataGridView.AutoResizeColumns()
+        StudyFlashCardsDataGridView.AutoResizeRows()
+
+    End Sub
+
     Function StudyFlashCardstoArray()
         ' Read each value in from the Set and
         ' Add it to an array of DiscoveryFlashCard

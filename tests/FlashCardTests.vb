@@ -37,6 +37,52 @@ Public Class FlashCardTests
     End Sub
 
     <Fact>
+    Public Sub CheckFile_RestructuresInvalidSetUnderItsOwnName()
+        Dim bad As String = Path.Combine(Folder, "Bad.bsfci")
+        File.WriteAllText(bad, "[Settings]" & vbCrLf & "Version=1" & vbCrLf)
+        Using New DialogAnswer(DialogResult.Yes)
+            Assert.True(Data.CheckFile(bad))
+        End Using
+        Assert.False(File.Exists(bad & ".bsfci"))
+        Assert.NotEqual(0, INIData.GetSetting(bad, "#ofCards"))
+    End Sub
+
+    <Fact>
+    Public Sub Grid_TypedFrontAndUncheckedInUseWriteTheCard()
+        UseCard(2, "front", "back")
+        Using form As New ViewStudyFlashCards()
+            form.Show()
+            Dim grid As DataGridView = form.StudyFlashCardsDataGridView
+            grid.CurrentCell = grid.Rows(1).Cells("Front")
+            Assert.True(grid.BeginEdit(True))
+            grid.EditingControl.Text = "typed"
+            grid.EndEdit()
+            grid.CurrentCell = grid.Rows(1).Cells("InUse")
+            Assert.True(grid.BeginEdit(True))
+            CType(grid.CurrentCell, DataGridViewCheckBoxCell).EditingCellFormattedValue = False
+            grid.EndEdit()
+        End Using
+        Assert.Equal("typed", INI.GetValue(SetFile & "i", "Card2", "FrontText"))
+        Assert.Equal("False", INI.GetValue(SetFile & "i", "Card2", "InUse"))
+    End Sub
+
+    <Fact>
+    Public Sub NextInstance_OpenLoadsTheNamedSetIntoTheGridOnYes()
+        Dim named As String = SetFile
+        CreateNewSet.CreateINISet(Folder & "\Other", 1)
+        Dim form As ViewStudyFlashCards = Global.TelriNia.DiscoveryFlashCards.My.MyProject.Forms.ViewStudyFlashCards
+        form.Show()
+        Dim args As New ObjectModel.ReadOnlyCollection(Of String)({"-open", named})
+        Using New DialogAnswer(DialogResult.Yes)
+            Dim app = Global.TelriNia.DiscoveryFlashCards.My.MyProject.Application
+            app.GetType.GetMethod("MyApplication_StartupNextInstance", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(app, {app, New ApplicationServices.StartupNextInstanceEventArgs(args, False)})
+        End Using
+        Assert.Equal("Set", AppSettings.OpenSet)
+        Assert.Equal(3, form.StudyFlashCardsDataGridView.Rows.Count)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub DeleteButton_TurnsCardOff()
         UseCard(2, "front", "back")
         Using form As New ViewStudyFlashCards()

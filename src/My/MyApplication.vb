@@ -171,9 +171,10 @@ Namespace My
                         Dim CurrentSetsPath As String = AppSettings.SetsPath
                         Dim CurrentOpenSet As String = AppSettings.OpenSet
                         Try
+                            ' The set is only recorded here; the question below decides whether it is loaded.
                             If Path.GetExtension(e.CommandLine.Item(i)) = ".bsfc" Or Path.GetExtension(e.CommandLine.Item(i)) = ".bsfci" Then
-                                AppSettings.SetsPath = Path.GetDirectoryName(e.CommandLine.Item(i))
-                                AppSettings.OpenSet = Path.GetFileNameWithoutExtension(e.CommandLine.Item(i))
+                                newflashcardopenset = e.CommandLine.Item(i)
+                                loadnewset = True
                             End If
                         Catch argOOR As ArgumentOutOfRangeException
                             MsgBox("The required path command-line argument was not specified. This should be the command-line argument that comes right after the ""-open"" argument." & vbCrLf & _
@@ -190,6 +191,9 @@ Namespace My
                             AppSettings.OpenSet = CurrentOpenSet
                         End Try
 
+
+                    Case "-study"
+                        testflashcardsset = True
 
                     Case "-uninstall"
                         ' End terminates immediately, without closing forms first as ExitApp does.
