@@ -106,7 +106,7 @@ Public Class AppSettings
 
 
                                 If MsgBox("The check for updates failed, an unknown error has occurred. Exception message:" & vbNewLine & vbNewLine & vbTab & """" & ErrMsg & """" & vbNewLine & vbNewLine & "This error has been logged in the error log file." & " Please get the error log file to TelriNia immediatly to avoid this problem" & " in the future." & vbNewLine & vbNewLine & "Would you like to upload the file now using the error log file upload" & " web page?", _
-                                  vbYesNo + vbCritical + vbQuestion + vbSystemModal, _
+                                  vbYesNo + vbCritical + vbSystemModal, _
                                   "Discovery FlashCards: Check for Updates Failed") = _
                                   vbYes Then
                                     Misc_Tools.ShellExecute(0, "open", "http://vendor.example/logfileupload/upload.html", 0, 0, 1)
@@ -125,13 +125,13 @@ Public Class AppSettings
                                              My.Computer.FileSystem.SpecialDirectories.Temp & "\TelriNia\Errorlogfile.log" & vbNewLine & vbNewLine & _
                                              "Here is the error that occured while trying to save the log file:" & vbNewLine & vbNewLine & "" & vbTab & """" & ex.Message & """" & vbNewLine & vbNewLine & _
                                              "Please change the log file path to another location.", _
-      vbCritical + vbQuestion + vbSystemModal, _
+      vbCritical + vbSystemModal, _
       "Discovery FlashCards: Bad Log File Location")
                             End Try
 
                         Else
                             MsgBox("The check for updates failed, an unknown error has occurred. Exception message:" & vbNewLine & vbNewLine & vbTab & """" & ErrMsg & """" & vbNewLine & vbNewLine & "You have error logging turned off, so no error log file was created." & " Please turn on logging program errors so that TelriNia can improve its software.", _
-    vbCritical + vbQuestion + vbSystemModal, _
+    vbCritical + vbSystemModal, _
       "Discovery FlashCards - Check for Updates Failed")
                         End If
                 End Select

@@ -69,6 +69,10 @@ Public Class CheckSpell
 
         Me.Hide()
 
+        ' The main form is changed here, on its own thread, and not from the worker.
+        ViewStudyFlashCards.StatusToolStripStatusLabel.Text = "Checking the Spelling of the Set!"
+        ViewStudyFlashCards.Refresh()
+
         ' DoWork reads the choices back from the set file, so they have to be saved before the
         ' worker starts.
         SpellingBackgroundWorker.RunWorkerAsync()
@@ -130,9 +134,6 @@ Public Class CheckSpell
                 End If
             Next CountCard
 
-            ' Quit is called with SaveChanges off, so no unsaved scratch documents are written.
-            WordApp.Quit(oFalse, emptyItem, emptyItem)
-
             MsgBox("The Spelling Check is complete!", MsgBoxStyle.Information, "Discovery FlashCards: Spell Check Complete")
         Catch ex As System.Runtime.InteropServices.COMException
             MsgBox("There was an error while checking the spelling of the set." & vbNewLine & vbNewLine _
@@ -143,6 +144,9 @@ Public Class CheckSpell
             ' The message has already been shown here, so the wrapped exception tells callers the
             ' error was handled.
             Throw New BSFCException("Handled Exception", ex)
+        Finally
+            ' Quit is called with SaveChanges off, so no unsaved scratch documents are written.
+            WordApp.Quit(oFalse, emptyItem, emptyItem)
         End Try
 
     End Sub
@@ -153,9 +157,6 @@ Public Class CheckSpell
     End Sub
 
     Private Sub SpellingBackgroundWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SpellingBackgroundWorker.DoWork
-        ViewStudyFlashCards.StatusToolStripStatusLabel.Text = "Checking the Spelling of the Set!"
-        ViewStudyFlashCards.Refresh()
-
         CheckSpellingOfSet(GetSetting(SetsPath & "\" & OpenSet & ".bsfc", "CheckFront"), _
         GetSetting(SetsPath & "\" & OpenSet & ".bsfc", "CheckBack"), GetSetting(SetsPath & "\" & OpenSet & ".bsfc", "CheckAddInfo"), _
         GetSetting(SetsPath & "\" & OpenSet & ".bsfc", "CheckInUse"))
@@ -166,6 +167,8 @@ Public Class CheckSpell
         ViewStudyFlashCards.StudyFlashCardsDataGridView.DataSource = ViewStudyFlashCards.StudyFlashCardstoArray()
         ViewStudyFlashCards.StatusToolStripStatusLabel.Text = "Ready"
         ViewStudyFlashCards.Refresh()
+        ' An error in DoWork arrives here, and the program's error handler logs and shows it.
+        If e.Error IsNot Nothing Then My.MyApplication.MyApplication_UnhandledException(Me, New ApplicationServices.UnhandledExceptionEventArgs(False, e.Error))
     End Sub
 
 End Class

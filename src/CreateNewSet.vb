@@ -98,7 +98,7 @@ Public Class CreateNewSet
         folderPath = Misc_Tools.PathWithoutInvalidChars(folderPath)
         filename = Misc_Tools.FileNameWithoutInvalidChars(filename)
         FilePath = folderPath & "\" & filename
-        If File.Exists(FilePath & ".bsfci") Then
+        If File.Exists(FilePath & ".bsfci") Or File.Exists(FilePath & ".bsfc") Then
             Dim AskIfOverite As MsgBoxResult = _
                 MsgBox("The set:  " & Chr(34) & FilePath & Chr(34) &
                         "  Already exists, would you like to overwrite the set and create a new set?", _
@@ -115,20 +115,22 @@ Public Class CreateNewSet
             ' below can open the file.
             Dim fs As IO.FileStream = File.Create(FilePath & ".bsfci")
             fs.Close()
+            ' A .bsfc of the same name would be loaded in place of the new set, so it is replaced too.
+            File.Delete(FilePath & ".bsfc")
             Try
                 'Write ini set configuration
                 INIData.SetSetting(FilePath & ".bsfci", "#ofCards", NumberCards, "Settings")
                 INI.SetValue(FilePath & ".bsfci", "Settings", "Version", 1.0)
-                Data.SetValue(FilePath & ".bsfc", "Settings", "Note",
+                Data.SetValue(FilePath & ".bsfci", "Settings", "Note",
                               "A """ & ChrW(22) & """ character is a line separator, this is due to the fact that INIs do not support multi-line values.")
                 File.AppendAllText(FilePath & ".bsfci", vbCrLf)
                 ' With NumberCards = 3 this writes sections Card1 to Card3, each with four keys,
                 ' and appends one blank line per card.
                 For i As Integer = 1 To NumberCards
-                    Data.SetValue(FilePath & ".bsfc", "Card" & CStr(i), "InUse", CStr(False))
-                    Data.SetValue(FilePath & ".bsfc", "Card" & CStr(i), "FrontText", "")
-                    Data.SetValue(FilePath & ".bsfc", "Card" & CStr(i), "BackText", "")
-                    Data.SetValue(FilePath & ".bsfc", "Card" & CStr(i), "AddInfo", "")
+                    Data.SetValue(FilePath & ".bsfci", "Card" & CStr(i), "InUse", CStr(False))
+                    Data.SetValue(FilePath & ".bsfci", "Card" & CStr(i), "FrontText", "")
+                    Data.SetValue(FilePath & ".bsfci", "Card" & CStr(i), "BackText", "")
+                    Data.SetValue(FilePath & ".bsfci", "Card" & CStr(i), "AddInfo", "")
                     File.AppendAllText(FilePath & ".bsfci", vbCrLf)
                 Next
                 ' The folder and extensionless name are stored separately, in the same form that

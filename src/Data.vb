@@ -184,9 +184,9 @@ Public Class Data
                     n += 1
                     cards &= """Card " & NumberToWord.Convert(n) & ""","
                     ' Text comes straight from the file, so line breaks stay as Chr(22) and roots
-                    ' stay as "sqrt" in the export.
-                    cards &= """" & GetValue(AppSettings.SetsPath & "\" & AppSettings.OpenSet & ".bsfc", "Card" & i, "FrontText") & ""","
-                    cards &= """" & GetValue(AppSettings.SetsPath & "\" & AppSettings.OpenSet & ".bsfc", "Card" & i, "BackText") & """"
+                    ' stay as "sqrt" in the export. Quotes inside a field are doubled, as CSV wants.
+                    cards &= """" & GetValue(AppSettings.SetsPath & "\" & AppSettings.OpenSet & ".bsfc", "Card" & i, "FrontText").Replace("""", """""") & ""","
+                    cards &= """" & GetValue(AppSettings.SetsPath & "\" & AppSettings.OpenSet & ".bsfc", "Card" & i, "BackText").Replace("""", """""") & """"
                     cards &= vbNewLine
                 End If
             Next

@@ -8,11 +8,10 @@ Public Class INIData
     Public Shared Function GetSetting(ByVal FilePath As String, ByVal KeyName As String, _
                                       Optional ByVal DefaultValue As Integer = 0, Optional ByVal SectionName As String = "Settings") As Integer
 
-        ' Only four digits are read, as the profile call's five-character buffer allowed: 12345 reads
-        ' as 1234. A key present with an empty value gives "", and the conversion then throws.
+        ' A key present with an empty value gives "", and the conversion then throws.
         Dim retchr As String = INI.GetValue(FilePath, SectionName, KeyName, CType(DefaultValue, String))
 
-        Return CType(Left(retchr, 4), Integer)
+        Return CType(retchr, Integer)
 
     End Function
 

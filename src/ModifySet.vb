@@ -109,7 +109,8 @@ Public Class ModifySet
                 AppSettings.OpenSet = Path.GetFileName(SetNameTextBox.Text)
                 AppSettings.SetsPath = Path.GetDirectoryName(SetNameTextBox.Text)
 
-                'Delete original
+                'Delete original, and a .bsfc of the same name, which the loader would read first
+                File.Delete(SetNameTextBox.Text & ".bsfc")
                 File.Delete(SetNameTextBox.Text & ".bsfci")
 
                 'Rename temp file to an original

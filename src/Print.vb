@@ -71,14 +71,14 @@ Public Class Print
                     Card = Card + 1
                 End If
             Else
-                ' The scan matches every entry equal to the current range, so "1-2,1-2" matches
-                ' twice on each of two passes and writes each card four times.
+                ' The scan stops at the first entry equal to the current range, so "1-2,1-2"
+                ' writes each card once per entry.
                 For I = 1 To RangeArray.Length
                     If RangeArray(I - 1) = RangeIndex Then
                         RangeSplit = RangeArray(I - 1).Split("-"c)
                         ' Only the first two parts of the split are used; CInt throws on a
-                        ' non-numeric bound, and a reversed range such as "5-3" runs no
-                        ' iterations.
+                        ' non-numeric bound, which the buttons report, and a reversed range such
+                        ' as "5-3" runs no iterations.
                         For J = CInt(RangeSplit(0)) To CInt(RangeSplit(1))
                             If (Data.GetValue(SetsPath & "\" & OpenSet & ".bsfc", "Card" & J, "InUse") = "True") Then
                                 File.AppendAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc", vbCrLf)
@@ -93,6 +93,7 @@ Public Class Print
                                 Card = Card + 1
                             End If
                         Next
+                        Exit For
                     End If
                 Next
             End If
@@ -104,7 +105,12 @@ Public Class Print
         If File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc") Then File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc")
         PrintRange = RangeTextBox.Text.Replace(" ", "")
         Card = 1
-        ActiveINI()
+        Try
+            ActiveINI()
+        Catch ex As InvalidCastException
+            MsgBox("The range """ & RangeTextBox.Text & """ is not valid. Use card numbers separated by '-' and ','.", MsgBoxStyle.Exclamation, "Discovery FlashCards: Invalid Range")
+            Exit Sub
+        End Try
         ' Notepad's /p switch prints the file; Wait is False, so this form does not block while
         ' Notepad runs.
         Shell("NOTEPAD.EXE /p """ & My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc""", AppWinStyle.MinimizedFocus, False)
@@ -113,7 +119,12 @@ Public Class Print
         If File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc") Then File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc")
         PrintRange = RangeTextBox.Text.Replace(" ", "")
         Card = 1
-        ActiveINI()
+        Try
+            ActiveINI()
+        Catch ex As InvalidCastException
+            MsgBox("The range """ & RangeTextBox.Text & """ is not valid. Use card numbers separated by '-' and ','.", MsgBoxStyle.Exclamation, "Discovery FlashCards: Invalid Range")
+            Exit Sub
+        End Try
         ' Opens the same file for viewing without waiting for Notepad to close.
         Shell("NOTEPAD.EXE """ & My.Computer.FileSystem.SpecialDirectories.Temp & "\" & OpenSet & ".bsfc""", AppWinStyle.NormalFocus, False)
     End Sub

@@ -155,6 +155,7 @@ Public Class Test
     ''' </summary>
     Private Sub CheckAnsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckAnsButton.Click
         CheckAnsButton.Enabled = False
+        SkipButton.Enabled = False
         BackofCardGroupBox.Visible = True
         If ExactAnsCheckBox.Checked = False Then
             CorrectButton.Visible = True

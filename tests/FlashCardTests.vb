@@ -17,6 +17,14 @@ Public Class FlashCardTests
         Assert.True(Data.CheckFile(SetFile))
         Assert.Equal(3, Data.NumberCards("OpenSet"))
         Assert.Equal("False", INI.GetValue(SetFile & "i", "Card3", "InUse"))
+        INI.SetValue(SetFile & "i", "Settings", "#ofCards", "12345")
+        Assert.Equal(12345, Data.NumberCards("OpenSet"))
+        File.Copy(SetFile & "i", SetFile)
+        Using New DialogAnswer(DialogResult.Yes)
+            Assert.True(CreateNewSet.CreateINISet(Folder & "\Set", 2))
+        End Using
+        Assert.False(File.Exists(SetFile))
+        Assert.Equal("False", INI.GetValue(SetFile & "i", "Card2", "InUse"))
     End Sub
 
     <Fact>
@@ -73,12 +81,17 @@ Public Class FlashCardTests
         Dim form As ViewStudyFlashCards = Global.TelriNia.DiscoveryFlashCards.My.MyProject.Forms.ViewStudyFlashCards
         form.Show()
         Dim args As New ObjectModel.ReadOnlyCollection(Of String)({"-open", named})
+        Dim app = Global.TelriNia.DiscoveryFlashCards.My.MyProject.Application
         Using New DialogAnswer(DialogResult.Yes)
-            Dim app = Global.TelriNia.DiscoveryFlashCards.My.MyProject.Application
             app.GetType.GetMethod("MyApplication_StartupNextInstance", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(app, {app, New ApplicationServices.StartupNextInstanceEventArgs(args, False)})
         End Using
         Assert.Equal("Set", AppSettings.OpenSet)
         Assert.Equal(3, form.StudyFlashCardsDataGridView.Rows.Count)
+        args = New ObjectModel.ReadOnlyCollection(Of String)({"-install", "-noclose"})
+        Using New DialogAnswer(DialogResult.OK)
+            app.GetType.GetMethod("MyApplication_StartupNextInstance", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(app, {app, New ApplicationServices.StartupNextInstanceEventArgs(args, False)})
+        End Using
+        Assert.True(form.Visible)
         form.Close()
     End Sub
 
@@ -105,11 +118,11 @@ Public Class FlashCardTests
 
     <Fact>
     Public Sub ExportToCSV_WritesCardsInUseNumberedInWords()
-        UseCard(1, "f1", "b1")
+        UseCard(1, "say ""hi""", "b1")
         UseCard(3, "f3", "b3")
         Dim csv As String = Path.Combine(Folder, "out.csv")
         Assert.True(Data.ExportToCSV(csv))
-        Assert.Equal("""Card One"",""f1"",""b1""" & vbCrLf & """Card Two"",""f3"",""b3""" & vbCrLf, File.ReadAllText(csv))
+        Assert.Equal("""Card One"",""say """"hi"""""",""b1""" & vbCrLf & """Card Two"",""f3"",""b3""" & vbCrLf, File.ReadAllText(csv))
     End Sub
 
     <Fact>
@@ -126,6 +139,10 @@ Public Class FlashCardTests
         Assert.Equal("f1", INI.GetValue(output, "Card 1", "Front"))
         Assert.Equal("b3", INI.GetValue(output, "Card 2", "Back"))
         Assert.Equal("", INI.GetValue(output, "Card 3", "Front"))
+        Using form As New Print(), answer As New DialogAnswer(DialogResult.OK)
+            form.RangeTextBox.Text = "1-"
+            Click(form, "OpenButton_Click")
+        End Using
     End Sub
 
     <Fact>
@@ -140,6 +157,7 @@ Public Class FlashCardTests
     <Fact>
     Public Sub ModifySet_ChangesNumberOfCardsAndKeepsCardsInUse()
         UseCard(3, "f3", "b3")
+        File.Move(SetFile & "i", SetFile)
         Using form As New ModifySet()
             form.Show()
             form.SetCardsNumericUpDown.Value = 5

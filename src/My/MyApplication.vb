@@ -198,11 +198,11 @@ Namespace My
                     Case "-uninstall"
                         ' End terminates immediately, without closing forms first as ExitApp does.
                         Uninstall()
-                        End
+                        If Close Then End
 
                     Case "-install"
                         Install()
-                        ExitApp()
+                        If Close Then ExitApp()
                     End Select
                 Next
                 If loadnewset Then
@@ -369,6 +369,8 @@ Namespace My
         ''' path.
         ''' </summary>
         Public Shared Sub ExitApp()
+            ' End skips the Shutdown handler, so a portable run removes its association here.
+            If My.Application.Portable Then Uninstall()
             For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
                 Application.OpenForms(i).Close()
             Next
