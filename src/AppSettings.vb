@@ -48,7 +48,7 @@ Public Class AppSettings
         UpInfo = CheckForUpdates.Check( _
           UPDATEINFO_URL, Product.ToString, My.Application.Info.Version.ToString)
         Dim ErrMsg As String
-        Dim Cache As String
+        Dim LogFileLocation As String
 
         Select Case UpInfo.Status
             Case CheckForUpdates.UpdateInfo.StatusData.UpdateAvailable
@@ -90,14 +90,14 @@ Public Class AppSettings
                         "Please install the install advanced function library found on in AdvFuncLib folder" & _
                         " in the install directory. If you have deleted this file it is avaDiscovery Byte's Website (vendor.example)")
                         If INIData.GetSetting(My.Application.Info.DirectoryPath & "\AppSettings.ini", "LogProgramErrors", vbYes, "Settings") <> vbNo Then
-                            Cache = TelriNia.AddTools.INI.GetValue(My.Application.Info.DirectoryPath & "\AppSettings.ini", "Settings", "LogFileLocation", "%AppDataDB%")
-                            Cache = Cache.ToLower.Replace("%appdir%", My.Application.Info.DirectoryPath)
-                            Cache = Cache.ToLower.Replace("%tempdb%", "%temp%\TelriNia")
-                            Cache = Cache.ToLower.Replace("%appdatadb%", "%appdata%\TelriNia")
-                            Cache = System.Environment.ExpandEnvironmentVariables(Cache)
+                            LogFileLocation = TelriNia.AddTools.INI.GetValue(My.Application.Info.DirectoryPath & "\AppSettings.ini", "Settings", "LogFileLocation", "%AppDataDB%")
+                            LogFileLocation = LogFileLocation.ToLower.Replace("%appdir%", My.Application.Info.DirectoryPath)
+                            LogFileLocation = LogFileLocation.ToLower.Replace("%tempdb%", "%temp%\TelriNia")
+                            LogFileLocation = LogFileLocation.ToLower.Replace("%appdatadb%", "%appdata%\TelriNia")
+                            LogFileLocation = System.Environment.ExpandEnvironmentVariables(LogFileLocation)
                             Try
-                                Directory.CreateDirectory(Cache)
-                                Dim file As String = Cache & "\Errorlogfile.log"
+                                Directory.CreateDirectory(LogFileLocation)
+                                Dim file As String = LogFileLocation & "\Errorlogfile.log"
                                 System.IO.File.AppendAllText(file, "" & vbTab)
                                 System.IO.File.AppendAllText(file, Now)
                                 System.IO.File.AppendAllText(file, vbNewLine & vbTab & "Discovery FlashCards Program Version:  " & My.Application.Info.Version.ToString & vbNewLine _

@@ -36,7 +36,7 @@ Public Class ModifySet
     Private Sub CreateSetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateSetButton.Click
 
         ' The temp name is fixed, and File.Create truncates any file left from an earlier run.
-        Dim TagedFile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\ModifySet.bsfci"
+        Dim TempSetFile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\ModifySet.bsfci"
 
         If INIRadioButton.Checked = True Then 'If INI radio box is checked
 
@@ -44,33 +44,33 @@ Public Class ModifySet
 
             Try
                 'Create or find the file
-                FileCreator = File.Create(TagedFile)
+                FileCreator = File.Create(TempSetFile)
 
                 'Close the temp file so changes can be made to it
                 FileCreator.Close()
 
                 'Sets the number of card cards the set will have
-                INIData.SetSetting(TagedFile, "#ofCards", CInt(SetCardsNumericUpDown.Value), "Settings")
+                INIData.SetSetting(TempSetFile, "#ofCards", CInt(SetCardsNumericUpDown.Value), "Settings")
 
                 'Write global settings for the set:
-                INI.SetValue(TagedFile, "Settings", "Version", 1.0)
+                INI.SetValue(TempSetFile, "Settings", "Version", 1.0)
                 ' ChrW(22) stands in for line breaks inside values, since INI values are
                 ' single-line.
-                INI.SetValue(TagedFile, "Settings", "Note", "A """ & ChrW(22) & """ character is a line separator, this is due to the fact that INIs do not support multi-line values.")
+                INI.SetValue(TempSetFile, "Settings", "Note", "A """ & ChrW(22) & """ character is a line separator, this is due to the fact that INIs do not support multi-line values.")
 
                 'Step by each line of the file to insert blank Discovery FlashCards
-                File.AppendAllText(TagedFile, ControlChars.CrLf)
+                File.AppendAllText(TempSetFile, ControlChars.CrLf)
 
                 ' Every card section is written blank first, so each copied card below lands on an
                 ' existing section.
                 For Card As Integer = 1 To SetCardsNumericUpDown.Value
 
-                    INI.SetValue(TagedFile, "Card" & Card, "InUse", False)
-                    INI.SetValue(TagedFile, "Card" & Card, "FrontText", "")
-                    INI.SetValue(TagedFile, "Card" & Card, "BackText", "")
-                    INI.SetValue(TagedFile, "Card" & Card, "AddInfo", "")
+                    INI.SetValue(TempSetFile, "Card" & Card, "InUse", False)
+                    INI.SetValue(TempSetFile, "Card" & Card, "FrontText", "")
+                    INI.SetValue(TempSetFile, "Card" & Card, "BackText", "")
+                    INI.SetValue(TempSetFile, "Card" & Card, "AddInfo", "")
 
-                    File.AppendAllText(TagedFile, ControlChars.CrLf)
+                    File.AppendAllText(TempSetFile, ControlChars.CrLf)
 
                 Next Card
 
@@ -87,7 +87,7 @@ Public Class ModifySet
                         ' cards 2, 5 and 9 become cards 1, 2 and 3.
                         SequencedCard += 1
 
-                        Dim CopiedFlashCard As New DiscoveryFlashCard(SequencedCard, TagedFile)
+                        Dim CopiedFlashCard As New DiscoveryFlashCard(SequencedCard, TempSetFile)
 
                         'write the old data to the new sequence card
                         CopiedFlashCard.InUse = True
@@ -114,7 +114,7 @@ Public Class ModifySet
                 File.Delete(SetNameTextBox.Text & ".bsfci")
 
                 'Rename temp file to an original
-                File.Move(TagedFile, SetNameTextBox.Text & ".bsfci")
+                File.Move(TempSetFile, SetNameTextBox.Text & ".bsfci")
 
                 ' The file has already been replaced by this point, so closing ends the operation.
                 Me.Close()

@@ -92,19 +92,19 @@ Public Class ViewStudyFlashCards
         ' Add it to an array of DiscoveryFlashCard
         ' Note: checking for InUse = TRUE must be done outside
         ' of this function to prevent entries with InUse = FALSE from being listed
-        Dim FamiliarFlashCardArray(Data.NumberCards("OpenSet") - 1) As DiscoveryFlashCard
+        Dim FlashCardArray(Data.NumberCards("OpenSet") - 1) As DiscoveryFlashCard
         Dim i As Integer
 
         For i = 0 To (Data.NumberCards("OpenSet") - 1)
             Dim NewCard As New DiscoveryFlashCard(i + 1)
-            FamiliarFlashCardArray(i) = NewCard
+            FlashCardArray(i) = NewCard
         Next
 
         StudyFlashCardsLabel.Text = "Open Set: '" & _
                                     AppSettings.SetsPath & "\" & _
                                     AppSettings.OpenSet & "'"
 
-        Return FamiliarFlashCardArray
+        Return FlashCardArray
 
     End Function
 

@@ -41,12 +41,12 @@ Namespace My
                 INI.SetValue(Application.Info.DirectoryPath & "\AppSettings.ini", "Settings", "Note", "This file is used to store the location of the current set being used by Discovery FlashCards. Modify it with caution!")
                 File.AppendAllText(Application.Info.DirectoryPath & "\AppSettings.ini", vbCrLf)
             End If
-            Dim username As Boolean = False
+            Dim userSectionFound As Boolean = False
             For Each sect As String In INI.GetAllSections((Application.Info.DirectoryPath & "\AppSettings.ini"))
-                If sect = User.Name Then username = True
+                If sect = User.Name Then userSectionFound = True
             Next
             ' If the current Windows user has no section yet, defaults are seeded for this user.
-            If Not username Then
+            If Not userSectionFound Then
                 AppSettings.OpenSet = "Sample Set"
                 AppSettings.SetsPath = Application.Info.DirectoryPath & "\Sets"
                 File.AppendAllText(Application.Info.DirectoryPath & "\AppSettings.ini", vbCrLf)
@@ -352,8 +352,8 @@ Namespace My
                 If bsfciFileType = "BsfciPortableFile" Then bsfciFileDescription = "Discovery FlashCards Portable INI Set" Else bsfciFileDescription = "Discovery FlashCards INI Set"
                 Dim bsfciFileActions() As FileAction
                 Dim Openbsfci As New FileAction("open", """" & Application.Info.DirectoryPath & "\" & Application.Info.AssemblyName & ".exe"" -open ""%1""", "Open Set", True)
-                Dim Closebsfci As New FileAction("study", """" & Application.Info.DirectoryPath & "\" & Application.Info.AssemblyName & ".exe"" -open ""%1"" -study", "Test/Study with Set", False)
-                bsfciFileActions = New FileAction() {Openbsfci, Closebsfci}
+                Dim Studybsfci As New FileAction("study", """" & Application.Info.DirectoryPath & "\" & Application.Info.AssemblyName & ".exe"" -open ""%1"" -study", "Test/Study with Set", False)
+                bsfciFileActions = New FileAction() {Openbsfci, Studybsfci}
                 Dim oldbsfciFileType As String = CreateFileAssociation(".bsfci", bsfciFileType, bsfciFileDescription, Application.Info.DirectoryPath & "\" & Application.Info.AssemblyName & ".exe" & ",-32512", bsfciFileActions)
                 ' Stores the type that .bsfci had before, so Uninstall can hand it back to
                 ' RemoveFileAssociation.
