@@ -46,7 +46,7 @@ Public Class AppSettings
 
         Dim UpInfo As CheckForUpdates.UpdateInfo
         UpInfo = CheckForUpdates.Check( _
-          UPDATEINFO_URL, Product.ToString, My.Application.Info.Version.ToString)
+          UPDATEINFO_URL, Product, My.Application.Info.Version.ToString)
         Dim ErrMsg As String
         Dim LogFileLocation As String
 
@@ -109,7 +109,7 @@ Public Class AppSettings
                                   vbYesNo + vbCritical + vbSystemModal, _
                                   "Discovery FlashCards: Check for Updates Failed") = _
                                   vbYes Then
-                                    Misc_Tools.ShellExecute(0, "open", "http://vendor.example/logfileupload/upload.html", 0, 0, 1)
+                                    Misc_Tools.ShellExecute(IntPtr.Zero, "open", "http://vendor.example/logfileupload/upload.html", 0, 0, Misc_Tools.SW_SHOWNORMAL)
                                 End If
 
                             Catch ex As System.Exception

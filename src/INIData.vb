@@ -9,9 +9,7 @@ Public Class INIData
                                       Optional ByVal DefaultValue As Integer = 0, Optional ByVal SectionName As String = "Settings") As Integer
 
         ' A key present with an empty value gives "", and the conversion then throws.
-        Dim retchr As String = INI.GetValue(FilePath, SectionName, KeyName, CType(DefaultValue, String))
-
-        Return CType(retchr, Integer)
+        Return CType(INI.GetValue(FilePath, SectionName, KeyName, CType(DefaultValue, String)), Integer)
 
     End Function
 

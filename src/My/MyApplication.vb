@@ -60,7 +60,7 @@ Namespace My
             ' The index runs from 1 to Count. Item(i - 1) is the current switch and Item(i) is the
             ' argument after it, which "-open" reads as its path.
             For i As Integer = 1 To Application.CommandLineArgs.Count
-                Select Case CStr(CArgs.Item(i - 1)).ToLower
+                Select Case CArgs.Item(i - 1).ToLower
                 Case "-portable"
                     ' Portable = True makes the Shutdown handler undo this association.
                     Call Install()
@@ -276,7 +276,7 @@ Namespace My
                         If MsgBox("A Handled Error has occured in the program, but the error could not be logged in the path specified in the settings file. The log has instead been saved to:" & vbCrLf & vbCrLf & _
                                   vbTab & My.Computer.FileSystem.SpecialDirectories.Temp & "\TelriNia\Errorlogfile.log" & vbCrLf & vbCrLf & _
                                   "Here is the error that occured while trying to save the log file:" & vbCrLf & vbCrLf & vbTab & """" & ex.Message & """" & vbCrLf & vbCrLf & _
-                                  "Please change the log file path to another location.", vbCritical Or vbSystemModal Or vbQuestion, "Discovery FlashCards: Bad Log File Location") = 6 Then
+                                  "Please change the log file path to another location.", vbCritical Or vbSystemModal Or vbQuestion, "Discovery FlashCards: Bad Log File Location") = MsgBoxResult.Yes Then
                             ' Launch a web browser on the creators web page
                             Call Misc_Tools.ShellExecute(IntPtr.Zero, "open", "http://errorlogs.example/logfileupload/upload.html", 0, 0, Misc_Tools.SW_SHOWNORMAL)
                         End If
