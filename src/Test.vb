@@ -60,7 +60,7 @@ Public Class Test
         CardNumber = 0
         ' Holds 0 through N-1, one entry per card position, as the unshuffled order.
         Dim SetArrayOriginal(0 To Data.NumberCards("OpenSet") - 1) As Integer
-        For sa As Integer = 0 To Data.NumberCards("OpenSet") - 1 'sets product original set array
+        For sa As Integer = 0 To Data.NumberCards("OpenSet") - 1 'sets up the original set array
             SetArrayOriginal(sa) = sa
         Next
 

@@ -302,7 +302,7 @@ Public Class ViewStudyFlashCards
 
     Private Sub TestStudyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestStudyToolStripMenuItem.Click
         StudyFlashCardsDataGridView.CommitEdit(DataGridViewDataErrorContexts.ClipboardContent)
-        Call testButton.PerformClick()
+        Call TestButton.PerformClick()
     End Sub
 
     ''' <summary>
@@ -382,7 +382,7 @@ Public Class ViewStudyFlashCards
         SaveFileDialog.FileName = AppSettings.OpenSet
         Dim DialogResult = SaveFileDialog.ShowDialog
         If DialogResult = Windows.Forms.DialogResult.OK Then
-            If data.ExportToCSV(SaveFileDialog.FileName) = True Then
+            If Data.ExportToCSV(SaveFileDialog.FileName) = True Then
 
             Else
                 Exit Sub
